@@ -77,7 +77,7 @@ Public Class Form1
         i左端 = (i横M - i横) * i駒M / 2
         ' Walk backwards because RemoveAt shifts the later controls down.
         For j As Integer = Me.Controls.Count - 1 To 0 Step -1
-            If TypeName(Me.Controls(j)) Is TypeName(cCHK) Then Me.Controls.RemoveAt(j)
+            If TypeName(Me.Controls(j)) = TypeName(cCHK) Then Me.Controls.RemoveAt(j)
         Next
         For w As Integer = 0 To i最大
             i番号 += 1
