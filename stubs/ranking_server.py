@@ -11,7 +11,7 @@ from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 
 CONFIG = sys.argv[1] if len(sys.argv) > 1 else os.path.join(
     os.path.dirname(os.path.abspath(__file__)), "..", "002_stkpzle", "src", "App.config")
-URL = ET.parse(CONFIG).find(".//setting[@name='RankingURL']/value").text.strip()
+URL = ET.parse(CONFIG).find("appSettings/add[@key='RankingURL']").get("value")
 entries = []  # (score, name, level)
 
 

@@ -17,7 +17,7 @@ Public Class Form3
     ''' </summary>
     Private Function fnc一覧(ByVal sQUERY As String) As Boolean
         Dim wRES As New webget.response
-        wRES.URL = My.Settings.RankingURL & sQUERY
+        wRES.URL = Configuration.ConfigurationManager.AppSettings("RankingURL") & sQUERY
         一覧.Items.Clear()
         If wRES.STATUS <> Net.HttpStatusCode.OK Then 状態.Text = wRES.MESSAGE : Return False
         一覧.Items.AddRange(wRES.DATA.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
