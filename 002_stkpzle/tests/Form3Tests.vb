@@ -60,7 +60,7 @@ Public Class Form3Tests
     <Fact>
     Public Sub 終わったゲームを一度だけ登録し良い得点から並ぶ()
         Dim f = 開始()
-        Dim names = {Guid.NewGuid().ToString("N"), Guid.NewGuid().ToString("N")}
+        Dim names = {Guid.NewGuid().ToString("N"), Guid.NewGuid().ToString("N") & " & Jerry"}
         For Each game In {(名前:=names(0), 種類:=キャラ.ゴミ箱, 得点:="4"), (名前:=names(1), 種類:=キャラ.出口, 得点:="64")}
             f.Button1.PerformClick()
             並べる(f, game.種類, 40, 41) : 押す(f, 40) : 押す(f, 40)

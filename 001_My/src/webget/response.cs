@@ -117,7 +117,7 @@ namespace webget
 
         public string Encode(string strWRD)
         {
-            return System.Uri.EscapeUriString(strWRD);
+            return System.Uri.EscapeDataString(strWRD);
         }
 
     }
