@@ -91,18 +91,23 @@ namespace webget
                 //サーバーからの応答を受信するためのHttpWebResponseを取得
                 System.Net.HttpWebResponse HttpWResp =
                     (System.Net.HttpWebResponse)HttpWReq.GetResponse();
+                try
+                {
+                    //応答データを受信するためのStreamを取得
+                    System.IO.Stream ResStrm = HttpWResp.GetResponseStream();
 
-                //応答データを受信するためのStreamを取得
-                System.IO.Stream ResStrm = HttpWResp.GetResponseStream();
-
-                //受信して保持する
-                System.IO.StreamReader sr =
-                    new System.IO.StreamReader(ResStrm);
-                // The whole body is read into memory before the status is recorded.
-                strRET = sr.ReadToEnd();
-                intSTS = (int)HttpWResp.StatusCode;
-                strSTS = HttpWResp.StatusDescription;
-                HttpWResp.Close();
+                    //受信して保持する
+                    System.IO.StreamReader sr =
+                        new System.IO.StreamReader(ResStrm);
+                    // The whole body is read into memory before the status is recorded.
+                    strRET = sr.ReadToEnd();
+                    intSTS = (int)HttpWResp.StatusCode;
+                    strSTS = HttpWResp.StatusDescription;
+                }
+                finally
+                {
+                    HttpWResp.Close();
+                }
             }
             catch (Exception e)
             {
