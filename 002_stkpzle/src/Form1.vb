@@ -75,9 +75,9 @@ Public Class Form1
         ' / 2 = 126.
         i上部 = MenuStrip1.Height + (i縦M - i縦) * i駒M / 2
         i左端 = (i横M - i横) * i駒M / 2
-        ' Walk backwards because RemoveAt shifts the later controls down.
+        ' Walk backwards because disposing a tile removes it and shifts the later controls down.
         For j As Integer = Me.Controls.Count - 1 To 0 Step -1
-            If TypeName(Me.Controls(j)) = TypeName(cCHK) Then Me.Controls.RemoveAt(j)
+            If TypeName(Me.Controls(j)) = TypeName(cCHK) Then Me.Controls(j).Dispose()
         Next
         For w As Integer = 0 To i最大
             i番号 += 1
