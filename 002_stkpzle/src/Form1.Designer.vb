@@ -39,8 +39,8 @@ Partial Class Form1
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.リセットToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.閉じるToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.オプションToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.あああToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.オプションToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.サイズToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.X16ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.X14ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.X12ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -57,7 +57,7 @@ Partial Class Form1
         Me.P6ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.P8ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ゴミ箱ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.オプションToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ヘルプToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.目次ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.バージョンToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
@@ -155,7 +155,7 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルToolStripMenuItem, Me.オプションToolStripMenuItem1, Me.オプションToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ファイルToolStripMenuItem, Me.オプションToolStripMenuItem, Me.ヘルプToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(612, 24)
@@ -192,20 +192,20 @@ Partial Class Form1
         Me.閉じるToolStripMenuItem.Size = New System.Drawing.Size(119, 22)
         Me.閉じるToolStripMenuItem.Text = "閉じる"
         '
-        'オプションToolStripMenuItem1
+        'オプションToolStripMenuItem
         '
-        Me.オプションToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.あああToolStripMenuItem, Me.コマToolStripMenuItem})
-        Me.オプションToolStripMenuItem1.Name = "オプションToolStripMenuItem1"
-        Me.オプションToolStripMenuItem1.Size = New System.Drawing.Size(62, 20)
-        Me.オプションToolStripMenuItem1.Text = "オプション"
-        Me.オプションToolStripMenuItem1.Visible = False
+        Me.オプションToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.サイズToolStripMenuItem, Me.コマToolStripMenuItem})
+        Me.オプションToolStripMenuItem.Name = "オプションToolStripMenuItem"
+        Me.オプションToolStripMenuItem.Size = New System.Drawing.Size(62, 20)
+        Me.オプションToolStripMenuItem.Text = "オプション"
+        Me.オプションToolStripMenuItem.Visible = False
         '
-        'あああToolStripMenuItem
+        'サイズToolStripMenuItem
         '
-        Me.あああToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.X16ToolStripMenuItem, Me.X14ToolStripMenuItem, Me.X12ToolStripMenuItem, Me.X10ToolStripMenuItem})
-        Me.あああToolStripMenuItem.Name = "あああToolStripMenuItem"
-        Me.あああToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
-        Me.あああToolStripMenuItem.Text = "サイズ"
+        Me.サイズToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.X16ToolStripMenuItem, Me.X14ToolStripMenuItem, Me.X12ToolStripMenuItem, Me.X10ToolStripMenuItem})
+        Me.サイズToolStripMenuItem.Name = "サイズToolStripMenuItem"
+        Me.サイズToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.サイズToolStripMenuItem.Text = "サイズ"
         '
         'X16ToolStripMenuItem
         '
@@ -326,12 +326,12 @@ Partial Class Form1
         Me.ゴミ箱ToolStripMenuItem.Size = New System.Drawing.Size(110, 22)
         Me.ゴミ箱ToolStripMenuItem.Text = "ゴミ箱"
         '
-        'オプションToolStripMenuItem
+        'ヘルプToolStripMenuItem
         '
-        Me.オプションToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.目次ToolStripMenuItem, Me.バージョンToolStripMenuItem})
-        Me.オプションToolStripMenuItem.Name = "オプションToolStripMenuItem"
-        Me.オプションToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
-        Me.オプションToolStripMenuItem.Text = "ヘルプ"
+        Me.ヘルプToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.目次ToolStripMenuItem, Me.バージョンToolStripMenuItem})
+        Me.ヘルプToolStripMenuItem.Name = "ヘルプToolStripMenuItem"
+        Me.ヘルプToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.ヘルプToolStripMenuItem.Text = "ヘルプ"
         '
         '目次ToolStripMenuItem
         '
@@ -384,13 +384,13 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents ファイルToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 閉じるToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents オプションToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 目次ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents バージョンToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents リセットToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents オプションToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents あああToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents オプションToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents サイズToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents X16ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents X14ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents X12ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
