@@ -103,7 +103,7 @@ Public Class Form1
     Private Sub subコマ初期化(ByVal cCHK As CheckBox)
         cCHK.Visible = True
         Dim iRND As Integer
-        iRND = RND.Next(i確率) : '4%
+        iRND = RND.Next(i確率) '4%
         ' Draws 0 to 69 fall ten each on kinds 0 to 6, and only the top few reach 7.
         iRND \= 10 '4%
         ' A disabled kind becomes ゴミ箱 rather than being redrawn, so ゴミ箱 grows more common.
@@ -111,8 +111,8 @@ Public Class Form1
         cCHK.Tag = iRND
         cCHK.Image = ImageList1.Images(iRND)
         cCHK.BackColor = Me.BackColor
-        cCHK.Checked() = False
-        cCHK.Enabled() = True
+        cCHK.Checked = False
+        cCHK.Enabled = True
     End Sub
     Private Sub subMouse_Down(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If Not sender.name = "" Then
@@ -193,10 +193,10 @@ Public Class Form1
         If Index >= 0 And Index <= aKOMA.Count - 1 Then Return Me(Index).Tag Else Return -1
     End Function
     Private Sub sub選択(ByVal Index As Integer)
-        Me(Index).BackColor = Color.Blue : Me(Index).Checked() = True
+        Me(Index).BackColor = Color.Blue : Me(Index).Checked = True
     End Sub
     Private Sub sub解除(ByVal Index As Integer)
-        Me(Index).BackColor = Me.BackColor : Me(Index).Checked() = False
+        Me(Index).BackColor = Me.BackColor : Me(Index).Checked = False
     End Sub
     Private Sub sub落下()
         ' Sorted and walked from the bottom so each column is handled by its lowest selected tile.
@@ -211,7 +211,7 @@ Public Class Form1
                 For index = aDEL(i) - i横 To 0 Step -i横    '落下元backcolor
                     If fnc選択済(index) = False Then aCHK.Add(Me(index))
                 Next : For index = aDEL(i) To 0 Step -i横 '落下先
-                    Me(index).Checked() = False
+                    Me(index).Checked = False
                     If aCHK.Count = 0 Then
                         subコマ初期化(Me(index))
                     Else
@@ -248,8 +248,8 @@ Public Class Form1
         Select Case i残り
             Case 0
                 b停止 = True : Timer1.Enabled = False : タイム.Text = "ゲームオーバー"
-                For Each cCHK As CheckBox In aKOMA : cCHK.Checked() = False
-                    cCHK.Enabled() = False : cCHK.BackColor = Me.BackColor
+                For Each cCHK As CheckBox In aKOMA : cCHK.Checked = False
+                    cCHK.Enabled = False : cCHK.BackColor = Me.BackColor
                 Next : b登録 = P4ToolStripMenuItem.Checked
                 ' Ranking entry is allowed only with the 4% clock setting and every kind enabled.
                 For Each bBUF As Boolean In bキャラ : b登録 = b登録 And bBUF : Next
@@ -330,6 +330,6 @@ Public Class Form1
         End If
     End Sub
     Private Sub ランキングToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ランキングToolStripMenuItem.Click
-        Form3.Show() : Form3.bINS.Enabled() = b登録
+        Form3.Show() : Form3.bINS.Enabled = b登録
     End Sub
 End Class
