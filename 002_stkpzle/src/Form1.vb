@@ -107,7 +107,7 @@ Public Class Form1
         ' Draws 0 to 69 fall ten each on kinds 0 to 6, and only the top few reach 7.
         iRND \= 10 '4%
         ' A disabled kind becomes ゴミ箱 rather than being redrawn, so ゴミ箱 grows more common.
-        If bキャラ(iRND) = False Then iRND = 2
+        If bキャラ(iRND) = False Then iRND = キャラ.ゴミ箱
         cCHK.Tag = iRND
         cCHK.Image = ImageList1.Images(iRND)
         cCHK.BackColor = Me.BackColor
