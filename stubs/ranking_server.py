@@ -1,7 +1,7 @@
 #!/usr/bin/env python3
 """Stand-in for the game's ranking server (the real one is not rebuilt here).
 
-Listens on 127.0.0.1 at the port of RankingURL in the game's config file (002_stkpzle/src/App.config,
+Listens on 127.0.0.1 at the port of RankingURL in the game's config file (stkpzle/src/App.config,
 or the file given as the first argument) and keeps the entries it is sent in memory.
   GET <address>                                 the ranking as text, one entry a line, best score first
   GET <address>?name=...&score=...&level=...    stores the entry, then answers the ranking the same way
@@ -10,7 +10,7 @@ import os, sys, urllib.parse, xml.etree.ElementTree as ET
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 
 CONFIG = sys.argv[1] if len(sys.argv) > 1 else os.path.join(
-    os.path.dirname(os.path.abspath(__file__)), "..", "002_stkpzle", "src", "App.config")
+    os.path.dirname(os.path.abspath(__file__)), "..", "stkpzle", "src", "App.config")
 URL = ET.parse(CONFIG).find("appSettings/add[@key='RankingURL']").get("value")
 entries = []  # (score, name, level)
 
